@@ -18,8 +18,17 @@ Namespace EnsinoBasico
 
             name = Path.GetFileName(filePath)
             contentTypeX = MimeMapping.GetMimeMapping(name)
-            base64File = "data:" & contentTypeX & ";base64," & Convert.ToBase64String(File.ReadAllBytes(filePath))
-            htmlWordContainer.Visible = False
+            If Path.GetExtension(name).ToLower() = ".docx" Then
+                Using doc As WordprocessingDocument = WordprocessingDocument.Open(filePath, False)
+                    For Each p As Paragraph In doc.MainDocumentPart.Document.Body.Descendants(Of Paragraph)()
+                        htmlWordContainer.InnerHtml &= "<p>" & HttpUtility.HtmlEncode(p.InnerText) & "</p>"
+                    Next
+                End Using
+                myIframeContainer.Visible = False
+            Else
+                base64File = "data:" & contentTypeX & ";base64," & Convert.ToBase64String(File.ReadAllBytes(filePath))
+                htmlWordContainer.Visible = False
+            End If
             DataBind()
         End Sub
     End Class
