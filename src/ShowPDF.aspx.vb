@@ -10,13 +10,13 @@ Namespace EnsinoBasico
         Public name As String
 
         Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-            Dim filePath As String = Server.MapPath("~/App_Data/" & Path.GetFileName(Request.QueryString("file")))
+            name = Path.GetFileName(Request.QueryString("file"))
+            Dim filePath As String = Server.MapPath("~/App_Data/" & name)
             If Not File.Exists(filePath) Then
                 Response.StatusCode = 404
                 Response.End()
             End If
 
-            name = Path.GetFileName(filePath)
             contentTypeX = MimeMapping.GetMimeMapping(name)
             If Path.GetExtension(name).ToLower() = ".docx" Then
                 Using doc As WordprocessingDocument = WordprocessingDocument.Open(filePath, False)
